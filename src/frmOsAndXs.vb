@@ -349,47 +349,38 @@ Public Class frmOsAndXs
         ' full line found below contains the square just played. Its owner is therefore player.
         ' Each check tests a single cell for emptiness; the two equalities make the other two
         ' cells match it.
-        Dim win As Boolean = False
 
         'read through the gameboard in search for a win
         If gameBoard(0) = gameBoard(1) AndAlso gameBoard(1) = gameBoard(2) AndAlso gameBoard(1) <> "" Then
             adjustScores(player)
-            win = True
             gameOn = False
         End If
         If gameBoard(3) = gameBoard(4) AndAlso gameBoard(4) = gameBoard(5) AndAlso gameBoard(3) <> "" Then
             adjustScores(player)
-            win = True
             gameOn = False
         End If
         If gameBoard(6) = gameBoard(7) AndAlso gameBoard(7) = gameBoard(8) AndAlso gameBoard(6) <> "" Then
             adjustScores(player)
-            win = True
             gameOn = False
         End If
         If gameBoard(0) = gameBoard(3) AndAlso gameBoard(3) = gameBoard(6) AndAlso gameBoard(0) <> "" Then
             adjustScores(player)
-            win = True
             gameOn = False
         End If
         If gameBoard(1) = gameBoard(4) AndAlso gameBoard(4) = gameBoard(7) AndAlso gameBoard(1) <> "" Then
             adjustScores(player)
-            win = True
             gameOn = False
         End If
         If gameBoard(2) = gameBoard(5) AndAlso gameBoard(5) = gameBoard(8) AndAlso gameBoard(2) <> "" Then
             adjustScores(player)
-            win = True
             gameOn = False
         End If
         If gameBoard(0) = gameBoard(4) AndAlso gameBoard(4) = gameBoard(8) AndAlso gameBoard(0) <> "" Then
             adjustScores(player)
-            win = True
             gameOn = False
         End If
         If gameBoard(2) = gameBoard(4) AndAlso gameBoard(4) = gameBoard(6) AndAlso gameBoard(2) <> "" Then
             adjustScores(player)
-            win = True
             gameOn = False
         End If
         ' gameOn can only have become False in the checks above, since processboard calls this
